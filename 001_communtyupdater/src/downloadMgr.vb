@@ -1,0 +1,52 @@
+Imports log4net
+
+Public Class downloadMgr
+    Dim Shared downloadLog As String = settings.logFolder & "\downloads.log"
+    Public Shared loggerDL As ILog
+
+    ''' <summary>
+    ''' Makes up to three attempts and stops at the first one that leaves the destination file in
+    ''' place. Returns False if all three fail.
+    ''' </summary>
+    Public Shared Function getFile(source As String, destination As String, Optional showUI As Boolean = False) As Boolean
+        Dim returnValue As Boolean = False
+        Dim retry As Integer = 1
+        writeLog("New download " & Date.Now.ToShortDateString & " " & Date.Now.ToShortTimeString)
+        writeLog("Source: " & source)
+        writeLog("destination: " & destination)
+        For attempt As Integer = retry To 3
+            writeLog("Attempt " & retry)
+            If download(source, destination, showUI) Then
+                writeLog("Success ")
+                returnValue = True
+                Exit For
+            End If
+            retry += 1
+        Next
+        Return returnValue
+    End Function
+
+    Public Shared Function download(source As String, destination As String, Optional ui As Boolean = False) As Boolean
+        Dim result As Boolean = False
+        Try
+            ' Overwrites the destination and times out after 3000 ms. Only ArgumentException is
+            ' caught here; other failures reach the caller.
+            My.Computer.Network.DownloadFile(source, destination, "", "", ui, 3000, True, FileIO.UICancelOption.DoNothing)
+        Catch ex As ArgumentException
+            writeLog(ex.ParamName)
+            If ex.InnerException IsNot Nothing Then
+                writeLog(ex.InnerException.Message)
+            End If
+            writeLog(ex.Message)
+        End Try
+        If My.Computer.FileSystem.FileExists(destination) Then
+            result = True
+        End If
+        Return result
+    End Function
+
+    Public Shared Sub writeLog(p1 As String)
+        loggerDL = LogManager.GetLogger("download")
+        loggerDL.Info(p1)
+    End Sub
+End Class

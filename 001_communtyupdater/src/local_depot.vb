@@ -1,0 +1,75 @@
+Imports System.Xml
+Imports System.IO
+
+Imports registry_x86.registry
+
+Public Class local_depot
+    Shared logFile As String = settings.logFolder & "\depot.rpt"
+    Shared className As String = My.Application.Info.AssemblyName
+    Shared depot As String = readParameter(settings.CConfigPath, "depot", "")
+    Public Shared logger As log4net.ILog
+
+    Public Shared Sub writeLog(p1 As String)
+        dialog_populate.stdout.AppendText(p1 & vbCrLf)
+        logger = log4net.LogManager.GetLogger("populate")
+        logger.Info(p1)
+    End Sub
+
+    Public Shared Sub populate()
+        dialog_populate.l_status.Text = "Initializing..."
+        Dim fileFormat As String = ""
+        For Each assembly As System.Reflection.Assembly In My.Application.Info.LoadedAssemblies
+            fileFormat = fileFormat & vbTab & assembly.FullName & vbCrLf
+        Next
+
+        Dim fileExe As String = My.Application.Info.DirectoryPath & "\" & My.Application.Info.AssemblyName & ".exe"
+
+
+        writeLog("== Begin of trace ==")
+        writeLog(className & "->depot->populate(-1)")
+
+        Dim myReader As XmlReader = New XmlTextReader(checkVersion.local_depotFile) With {.XmlResolver = Nothing}
+        While myReader.Read()
+            Select Case myReader.NodeType
+                Case XmlNodeType.Element
+                    If myReader.HasAttributes Then
+                        If myReader.GetAttribute(0).ToLower <> "public" Then
+                            Dim fileName As String = myReader.GetAttribute(2)
+                            Dim fileTargetPath As String
+                            Dim fileUrl As String
+
+                            writeLog(className & "->depot->get(""" & fileName & """)")
+                            If My.Computer.FileSystem.FileExists(depot & "\" & fileName) Then
+                                writeLog("result: file already in the depot, skipped.")
+                            Else
+
+                                fileTargetPath = depot & "\" & fileName
+                                fileUrl = readParameter(settings.serverKeyPath, "url", "") & fileName
+
+                                downloadMgr.getFile(fileUrl, fileTargetPath, False)
+
+                                If My.Computer.FileSystem.FileExists(depot & "\" & fileName) Then
+                                    writeLog(className & "->depot->get(""" & fileName & """)->Succeeded")
+                                Else
+                                    writeLog(className & "->depot->get(""" & fileName & """)->Failed")
+                                End If
+
+                                writeLog("result: """ & fileName & """")
+                            End If
+                        End If
+                    End If
+            End Select
+
+        End While
+
+        writeLog(className & "->depot->finalize()")
+        dialog_populate.bPopulateDone.Variable = True
+        dialog_populate.l_status.Text = "All done"
+
+
+        Console.WriteLine("Depot populated")
+
+        Console.WriteLine("== End of trace ==")
+
+    End Sub
+End Class

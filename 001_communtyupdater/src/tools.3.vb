@@ -1,0 +1,461 @@
+Imports System.Runtime.InteropServices.Marshal
+Imports System.Globalization
+Imports System.Threading
+Imports Microsoft.Win32
+Imports Win = Microsoft.Win32
+
+Partial Public Class tools
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' This is shared by every instance of the form.
+    ''' </summary>
+    Public Shared logger As log4net.ILog
+
+    Friend WithEvents cb_a3toP As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_depbo As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_indenter As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_rapify As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_pboproject As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_eliteness As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_deogg As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_poseidon As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_convertWrp As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_dekey As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_dep3d As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_depac As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_depew As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_derap As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_dertm As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_detex As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_deWrp As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_dewss As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_extractPBo As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_isRap As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_MakePbo As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_MoveFolder As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_queryAddons As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_setVersion As System.Windows.Forms.CheckBox
+
+#Region " Tech updaters download "
+    Private Sub l_tech_QueryAddons_Click(sender As Object, e As EventArgs) Handles l_tech_QueryAddons.Click
+        ' The tool name goes in lower case, for example "QueryAddons" becomes "queryaddons". Any
+        ' new tool link here should pass its name in the same form.
+        dialog_update.ToolName = "QueryAddons".ToLower
+        ' ShowDialog is modal and returns only after the update dialog closes.
+        dialog_update.ShowDialog()
+    End Sub
+
+    Private Sub l_tech_SetVersion_Click(sender As Object, e As EventArgs) Handles l_tech_SetVersion.Click
+        dialog_update.ToolName = "SetVersion".ToLower
+        dialog_update.ShowDialog()
+    End Sub
+
+    Private Sub l_tech_DeWss_Click(sender As Object, e As EventArgs) Handles l_tech_DeWss.Click
+        dialog_update.ToolName = "DeWss".ToLower
+        dialog_update.ShowDialog()
+    End Sub
+
+    Private Sub ForumsToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles ForumsToolStripMenuItem.Click
+        Process.Start("http://forums.bistudio.com/showthread.php?181766-Community-Tools-Updater")
+    End Sub
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        dialog_upd.ShowDialog()
+
+    End Sub
+
+    Private Sub LocalToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LocalToolStripMenuItem.Click
+        ' The catalogue is looked for next to the executable and opened with whatever program the
+        ' shell links to .xml. If the file is missing, Process.Start throws.
+        Process.Start(My.Application.Info.DirectoryPath + "\depot.xml")
+    End Sub
+
+    Private Sub DistantToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DistantToolStripMenuItem.Click
+        Process.Start("http://updates.example/app/tools/community/xml")
+    End Sub
+
+#End Region
+
+#Region " GUI "
+
+    ''' <summary>
+    ''' Every tool checkbox shares this handler, so each one uses the same label cycle. "Up to date"
+    ''' plus checked becomes a red "Force reinstall", and unchecking that goes back to a green "Up
+    ''' to date". Labels like "Install" are left unchanged.
+    ''' </summary>
+    Private Sub cb_CheckedChanged(ByVal sender As CheckBox, ByVal e As EventArgs) _
+    Handles _
+    cb_deogg.CheckedChanged, _
+    cb_depbo.CheckedChanged, _
+    cb_depbo.CheckedChanged, _
+    cb_eliteness.CheckedChanged, _
+    cb_indenter.CheckedChanged, _
+    cb_pboproject.CheckedChanged, _
+    cb_poseidon.CheckedChanged, _
+    cb_rapify.CheckedChanged, _
+    cb_a3toP.CheckedChanged, _
+    cb_convertWrp.CheckedChanged, _
+    cb_dekey.CheckedChanged, _
+    cb_dep3d.CheckedChanged, _
+    cb_depac.CheckedChanged, _
+    cb_depew.CheckedChanged, _
+    cb_derap.CheckedChanged, _
+    cb_dertm.CheckedChanged, _
+    cb_detex.CheckedChanged, _
+    cb_deWrp.CheckedChanged, _
+    cb_dewss.CheckedChanged, _
+    cb_extractPBo.CheckedChanged, _
+    cb_isRap.CheckedChanged, _
+    cb_MakePbo.CheckedChanged, _
+    cb_MoveFolder.CheckedChanged, _
+    cb_queryAddons.CheckedChanged, _
+    cb_setVersion.CheckedChanged
+        ' The logger is shared and used here without a Nothing check, so it must be assigned
+        ' before any checkbox on this form can raise CheckedChanged.
+        logger.Debug("cb_CheckedChanged(" & sender.Name & ", " & sender.Text & ")")
+        If sender.Checked Then
+            ' The incoming label is compared case-insensitively, because the bulk actions also
+            ' match "up to date" in lower case.
+            If sender.Text.ToLower = "up to date" Then
+                sender.Text = "Force reinstall"
+                sender.ForeColor = Color.DarkRed
+            End If
+        End If
+        If Not sender.Checked Then
+            ' This comparison is exact, which works because the only place that writes "Force
+            ' reinstall" is the branch above with this spelling. Changing either string breaks the
+            ' way back to "Up to date".
+            If sender.Text = "Force reinstall" Then
+                sender.Text = "Up to date"
+                sender.ForeColor = Color.Green
+            End If
+        End If
+
+        logger.Debug(sender.Name.ToString + " " + sender.Text + " " + CStr(sender.Checked))
+    End Sub
+
+#End Region
+
+#Region " ContextMenu "
+
+    Private Sub ForceReinstallToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ForceReinstallToolStripMenuItem.Click
+        ' Setting Checked raises CheckedChanged, so the shared handler relabels each box as "Force
+        ' reinstall" while the loop runs. The label test comes before the assignment, so each box
+        ' is judged on its label before the change.
+        For Each item In CType(getCbList(), Object())
+            If item.enabled Then
+                If item.text.Tolower = "up to date" Then
+                    item.Checked = True
+                End If
+            End If
+        Next
+    End Sub
+
+    Private Sub CheckAllToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CheckAllToolStripMenuItem.Click
+        ' Disabled boxes are skipped by every bulk action, so a tool that cannot be chosen keeps
+        ' its state.
+        For Each item In CType(getCbList(), Object())
+            If item.enabled Then
+                item.Checked = True
+            End If
+        Next
+    End Sub
+
+    Private Sub UncheckAllToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UncheckAllToolStripMenuItem.Click
+        For Each item In CType(getCbList(), Object())
+            If item.enabled Then
+                item.Checked = False
+            End If
+        Next
+    End Sub
+
+    Private Sub InvertSelectionToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InvertSelectionToolStripMenuItem.Click
+        For Each item In CType(getCbList(), Object())
+            If item.enabled Then
+                ' A box showing "Up to date" that gets checked here becomes "Force reinstall". A
+                ' "Force reinstall" box that gets unchecked goes back to "Up to date", so
+                ' inverting twice restores both the labels and the checks.
+                item.Checked = IIf(item.checked, False, True)
+            End If
+        Next
+    End Sub
+
+    Private Sub InstallOfUninstalledToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InstallOfUninstalledToolStripMenuItem.Click
+        For Each item In CType(getCbList(), Object())
+            If item.enabled Then
+                ' Only tools labelled "install" are picked, matched in lower case. Up-to-date
+                ' tools and tools with any other label stay as they are.
+                If item.text.Tolower = "install" Then
+                    item.Checked = True
+                End If
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A new array is built on every call, and its order sets the order the bulk actions visit the
+    ''' boxes. A tool checkbox left out of this list is never reached by the context menu. The
+    ''' function has no declared type, so callers cast to Object() and reach Enabled, Text and
+    ''' Checked through late binding.
+    ''' </summary>
+    Private Function getCbList()
+        Return New CheckBox() {cb_deogg,
+                               cb_depbo,
+                               cb_eliteness,
+                               cb_indenter,
+                               cb_pboproject,
+                               cb_poseidon,
+                               cb_rapify,
+                               cb_a3toP,
+                               cb_convertWrp,
+                               cb_dekey,
+                               cb_dep3d,
+                               cb_depac,
+                               cb_depew,
+                               cb_derap,
+                               cb_dertm,
+                               cb_detex,
+                               cb_deWrp,
+                               cb_dewss,
+                               cb_extractPBo,
+                               cb_isRap,
+                               cb_MakePbo,
+                               cb_MoveFolder,
+                               cb_queryAddons,
+                               cb_setVersion
+                              }
+    End Function
+
+    Private Sub PutMeUpToDateToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PutMeUpToDateToolStripMenuItem.Click
+        ' This checks every enabled tool whose label is neither "up to date" nor "force
+        ' reinstall", in any case. So tools needing an install or update are selected, and current
+        ' ones are not reinstalled.
+        For Each item In CType(getCbList(), Object())
+            If item.enabled Then
+                If Not item.text.Tolower = "up to date" And Not item.text.Tolower = "force reinstall" Then
+                    item.Checked = True
+                End If
+            End If
+        Next
+    End Sub
+
+#End Region
+
+End Class
+
+#Region " Resources.Designer.vb "
+
+
+Namespace My.Resources
+    
+    '''<summary>
+    '''  Une classe de ressource fortement typée destinée, entre autres, à la consultation des chaînes localisées.
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "4.0.0.0"),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute(),  _
+     Global.Microsoft.VisualBasic.HideModuleNameAttribute()>  _
+    Friend Module Resources
+        
+        Private resourceMan As Global.System.Resources.ResourceManager
+        
+        ''' <summary>
+        ''' When this is Nothing, lookups use the current thread's UI culture.
+        ''' </summary>
+        Private resourceCulture As Global.System.Globalization.CultureInfo
+        
+        '''<summary>
+        '''  Retourne l'instance ResourceManager mise en cache utilisée par cette classe.
+        '''</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                ' The ResourceManager is created on first use and then reused for every lookup.
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("communty_updater.Resources", GetType(Resources).Assembly)
+                    resourceMan = temp
+                End If
+                Return resourceMan
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Remplace la propriété CurrentUICulture du thread actuel pour toutes
+        '''  les recherches de ressources à l'aide de cette classe de ressource fortement typée.
+        '''</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Friend Property Culture() As Global.System.Globalization.CultureInfo
+            Get
+                Return resourceCulture
+            End Get
+            Set
+                resourceCulture = value
+            End Set
+        End Property
+        
+        '''<summary>
+        '''  Recherche une ressource localisée de type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property _706x58() As System.Drawing.Bitmap
+            Get
+                ' GetObject returns Nothing when no resource has this name, and the cast then
+                ' gives Nothing rather than throwing.
+                Dim obj As Object = ResourceManager.GetObject("_706x58", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Recherche une ressource localisée de type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property ban_ctu() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("ban_ctu", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Recherche une ressource localisée de type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property btn_over_706x58() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("btn_over_706x58", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Recherche une ressource localisée de type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property dialog_header() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("dialog_header", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Recherche une ressource localisée de type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property dialog_header1() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("dialog_header1", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Recherche une ressource localisée de type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property taskAssigned_ca() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("taskAssigned_ca", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Recherche une ressource localisée de type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property taskCanceled_ca() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("taskCanceled_ca", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Recherche une ressource localisée de type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property taskFailed_ca() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("taskFailed_ca", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Recherche une ressource localisée de type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property taskSucceeded_ca() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("taskSucceeded_ca", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+    End Module
+End Namespace
+#End Region
+
+#Region " MySettings "
+
+Namespace My
+    
+    <Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "12.0.0.0"),  _
+     Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+    Partial Friend NotInheritable Class MySettings
+        Inherits Global.System.Configuration.ApplicationSettingsBase
+        
+        ''' <summary>
+        ''' The settings instance is wrapped by Synchronized, so reads and writes through Default
+        ''' are serialised across threads.
+        ''' </summary>
+        Private Shared defaultInstance As MySettings = CType(Global.System.Configuration.ApplicationSettingsBase.Synchronized(New MySettings()),MySettings)
+        
+#Region "Fonctionnalité de sauvegarde automatique My.Settings"
+#If _MyType = "WindowsForms" Then
+    Private Shared addedHandler As Boolean
+
+    Private Shared addedHandlerLockObject As New Object
+
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
+    Private Shared Sub AutoSaveSettings(ByVal sender As Global.System.Object, ByVal e As Global.System.EventArgs)
+        ' Settings are written at shutdown only when the application has SaveMySettingsOnExit
+        ' turned on.
+        If My.Application.SaveMySettingsOnExit Then
+            My.Settings.Save()
+        End If
+    End Sub
+#End If
+#End Region
+        
+        Public Shared ReadOnly Property [Default]() As MySettings
+            Get
+                
+#If _MyType = "WindowsForms" Then
+               ' This uses double-checked locking so the Shutdown handler is attached only once,
+               ' even if Default is first read by several threads at the same time.
+               If Not addedHandler Then
+                    SyncLock addedHandlerLockObject
+                        If Not addedHandler Then
+                            AddHandler My.Application.Shutdown, AddressOf AutoSaveSettings
+                            addedHandler = True
+                        End If
+                    End SyncLock
+                End If
+#End If
+                Return defaultInstance
+            End Get
+        End Property
+    End Class
+End Namespace
+
+Namespace My
+    
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+    Friend Module MySettingsProperty
+        
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
+        Friend ReadOnly Property Settings() As Global.communty_updater.My.MySettings
+            Get
+                Return Global.communty_updater.My.MySettings.Default
+            End Get
+        End Property
+    End Module
+End Namespace
+#End Region
