@@ -22,6 +22,10 @@ Public Class settings
         myKey = My.Computer.Registry.CurrentUser.CreateSubKey("Software\bohemia interactive\Poseidon Tools" & serverKeyPath)
         myKey = My.Computer.Registry.CurrentUser.CreateSubKey("Software\bohemia interactive\Poseidon Tools" & CConfigPath)
         myKey.Close()
+
+        registry_x86.registry.AddParameter(updaterKeyPath, "gui", "communtyUpdater.exe")
+        registry_x86.registry.AddParameter(updaterKeyPath, "path", My.Application.Info.DirectoryPath)
+        registry_x86.registry.AddParameter(updaterKeyPath, "version", My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor)
         registry_x86.registry.AddParameter(AppKeyPath, "poseidonPath", registry_x86.registry.readParameter("", "Path", ""))
         registry_x86.registry.AddParameter(AppKeyPath, "poseidonFile", "poseidon.exe")
         registry_x86.registry.AddParameter(AppKeyPath, "depboPath", "C:\Program Files (x86)\Mikero\DePboTools\bin")
@@ -73,8 +77,8 @@ Public Class settings
         registry_x86.registry.AddParameter(AppKeyPath, "SetVersionPath", "C:\Program Files (x86)\Mikero\DePboTools\bin")
         registry_x86.registry.AddParameter(AppKeyPath, "SetVersionFile", "SetVersion.exe")
 
-        registry_x86.registry.AddParameter(serverKeyPath, "url", "http://updates.example/app/tools/community/")
-        registry_x86.registry.AddParameter(serverKeyPath, "server", "203.0.113.10")
+        registry_x86.registry.AddParameter(serverKeyPath, "url", My.Settings.url)
+        registry_x86.registry.AddParameter(serverKeyPath, "server", My.Settings.server)
         registry_x86.registry.AddParameter(serverKeyPath, "format", "xml")
         registry_x86.registry.AddParameter(serverKeyPath, "script", "/depot.php")
         registry_x86.registry.AddParameter(serverKeyPath, "json", "?callback=json")

@@ -7,36 +7,6 @@ Imports Win = Microsoft.Win32
 Partial Public Class tools
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' This is shared by every instance of the form.
-    ''' </summary>
-    Public Shared logger As log4net.ILog
-
-    Friend WithEvents cb_a3toP As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_depbo As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_indenter As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_rapify As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_pboproject As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_eliteness As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_deogg As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_poseidon As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_convertWrp As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_dekey As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_dep3d As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_depac As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_depew As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_derap As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_dertm As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_detex As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_deWrp As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_dewss As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_extractPBo As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_isRap As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_MakePbo As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_MoveFolder As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_queryAddons As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_setVersion As System.Windows.Forms.CheckBox
-
 #Region " Tech updaters download "
     Private Sub l_tech_QueryAddons_Click(sender As Object, e As EventArgs) Handles l_tech_QueryAddons.Click
         ' The tool name goes in lower case, for example "QueryAddons" becomes "queryaddons". Any

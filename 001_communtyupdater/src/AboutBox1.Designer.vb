@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class _temp
+Partial Class AboutBox1
     Inherits System.Windows.Forms.Form
 
     'Form remplace la méthode Dispose pour nettoyer la liste des composants.
@@ -22,7 +22,7 @@ Partial Class _temp
     'Ne la modifiez pas à l'aide de l'éditeur de code.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(_temp))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AboutBox1))
         Me.TextBoxDescription = New System.Windows.Forms.TextBox
         Me.SuspendLayout()
         '
@@ -40,14 +40,14 @@ Partial Class _temp
         Me.TextBoxDescription.TabStop = False
         Me.TextBoxDescription.Text = resources.GetString("TextBoxDescription.Text")
         '
-        '_temp
+        'AboutBox1
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(510, 621)
         Me.Controls.Add(Me.TextBoxDescription)
         Me.DataBindings.Add(New System.Windows.Forms.Binding("Text", My.MySettings.Default, "test", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
-        Me.Name = "_temp"
+        Me.Name = "AboutBox1"
         Me.Text = ""
         Me.ResumeLayout(False)
         Me.PerformLayout()

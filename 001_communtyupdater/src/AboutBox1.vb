@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Title text is bound to the setting "test", updating on change.
 ''' </summary>
-Public Class _temp
+Public Class AboutBox1
 
 End Class
