@@ -32,7 +32,7 @@ Public Class checkVersion
 
         ' The old copy is removed first because download success is judged only by the file
         ' existing afterwards, so a leftover file would hide a failed download.
-        If My.Computer.FileSystem.FileExists(local_depotFile) Then My.Computer.FileSystem.DeleteFile(local_depotFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+        If My.Computer.FileSystem.FileExists(local_depotFile) Then My.Computer.FileSystem.DeleteFile(local_depotFile)
         downloadMgr.getFile(dist_depotFile, local_depotFile, True)
         ' Local Version
         Dim tOpen As Boolean = False
@@ -51,7 +51,7 @@ Public Class checkVersion
         fileTable("eliteness", tools.l_local_eliteness, tools.l_depot_eliteness, tools.cb_eliteness, tools.l_tech_Eliteness)
         fileTable("indenter", tools.l_local_indenter, tools.l_depot_indenter, tools.cb_indenter, tools.l_tech_indenter)
         fileTable("pboproject", tools.l_local_pboproject, tools.l_depot_pboproject, tools.cb_pboproject, tools.l_tech_pboproject)
-        fileTable("poseidontools", tools.l_local_poseidon, tools.l_depot_poseidon, tools.cb_poseidon, tools.l_tech_poseidonTools)
+        fileTable("poseidon", tools.l_local_poseidon, tools.l_depot_poseidon, tools.cb_poseidon, tools.l_tech_poseidonTools)
         fileTable("rapify", tools.l_local_rapify, tools.l_depot_rapify, tools.cb_rapify, tools.l_tech_rapify)
         fileTable("Arma3P", tools.l_local_a3toP, tools.l_depot_a3toP, tools.cb_a3toP, tools.l_tech_A3toP)
         fileTable("ConvertWrp", tools.l_local_ConvertWrp, tools.l_depot_convertWrp, tools.cb_convertWrp, tools.l_tech_convertWrp)

@@ -143,7 +143,7 @@ Partial Public Class tools
     Private Sub l_tech_poseidonTools_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles l_tech_poseidonTools.Click
         ' Keys are always passed in lower case, so the dialog gets the same key whatever case the
         ' literal uses.
-        Dialog_update.ToolName = "poseidontools".ToLower()
+        Dialog_update.ToolName = "poseidon".ToLower()
         Dialog_update.ShowDialog()
     End Sub
     Private Sub l_tech_DeOgg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles l_tech_DeOgg.Click
