@@ -28,6 +28,7 @@ Public Class local_depot
         writeLog("== Begin of trace ==")
         writeLog(className & "->depot->populate(-1)")
 
+        If Not My.Computer.FileSystem.DirectoryExists(depot) Then My.Computer.FileSystem.CreateDirectory(depot)
         Dim myReader As XmlReader = New XmlTextReader(checkVersion.local_depotFile) With {.XmlResolver = Nothing}
         While myReader.Read()
             Select Case myReader.NodeType

@@ -155,7 +155,7 @@ Public Class updateTools
             writeLog(className & "->" & toolName & "->install->bState=1")
             writeLog(className & "->" & toolName & "->install->bInstalled=0")
 
-            If shortLink = "" Then
+            If shortLink = "" OrElse Not isInsideDepot(shortLink) Then
                 writeLog(className & "->" & toolName & "->getShortLink()" & _nok)
                 writeLog("result: NONE")
                 writeLog(className & "->" & toolName & "->dispoe()" & _ok)
@@ -196,7 +196,7 @@ Public Class updateTools
             Dim installer As New System.Diagnostics.Process()
             installer.StartInfo.Arguments = "/S /D"
             installer.StartInfo.WorkingDirectory = depot
-            installer.StartInfo.FileName = shortLink
+            installer.StartInfo.FileName = depot & "\" & shortLink
 
             writeLog(className & "->" & toolName & "->install->run()")
             installer.Start()
@@ -241,6 +241,13 @@ Public Class updateTools
 
 
     End Sub
+
+    Private Shared Function isInsideDepot(fileName As String) As Boolean
+        Dim basePath As String = Path.GetFullPath(depot & "\")
+        Dim targetPath As String = Path.GetFullPath(depot & "\" & fileName)
+        Return targetPath.Length > basePath.Length AndAlso _
+            targetPath.StartsWith(basePath, StringComparison.OrdinalIgnoreCase)
+    End Function
 
     Public Shared Sub writeLog(p1 As String)
         logger = log4net.LogManager.GetLogger("update")
