@@ -17,8 +17,7 @@ if ! curl -sf -o /dev/null "${url}xml"; then
   until curl -sf -o /dev/null "${url}xml"; do sleep 0.2; done
 fi
 
-chmod +x "$root/stubs/explorer/bin/Debug/net48/explorer.exe"
-export PATH="$root/stubs/explorer/bin/Debug/net48:$PATH" MONO_IOMAP=all
+export PATH="$root/stubs/explorer/path:$PATH" MONO_IOMAP=all
 if [ -z "${DISPLAY:-}" ]; then
   Xvfb :88 -screen 0 1280x1024x24 -nolisten tcp >/dev/null 2>&1 &
   export DISPLAY=:88
