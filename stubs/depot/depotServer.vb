@@ -49,7 +49,9 @@ Public Class depotServer
             Dim context As HttpListenerContext
             Try
                 context = listener.GetContext()
-            Catch ex As Exception When Not listener.IsListening
+            Catch ex As HttpListenerException
+                Return
+            Catch ex As ObjectDisposedException
                 Return
             End Try
             Dim body As Byte() = Answer(Uri.UnescapeDataString(context.Request.Url.Segments.Last()))

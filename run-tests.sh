@@ -1,0 +1,21 @@
+#!/usr/bin/env bash
+# Builds everything, then runs both programs' tests under Mono (MONO_IOMAP=all) on a throw-away
+# Xvfb display, with the registry in a throw-away HOME. Ends with "N passed, N failed".
+set -uo pipefail
+root=$(cd "$(dirname "$0")" && pwd)
+dotnet build "$root/tools.sln" -nologo -v quiet || exit 1
+packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
+runner=${packages%/}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
+
+export HOME=$(mktemp -d) MONO_IOMAP=all
+xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" \
+  "$root/001_communtyupdater/tests/bin/Debug/net48/communtyupdater.Tests.dll" \
+  "$root/002_editsettings/tests/bin/Debug/net48/editsettings.Tests.dll" \
+  -parallel none -xml "$HOME/results.xml"
+status=$?
+if [ -f "$HOME/results.xml" ]; then
+  passed=$(grep -o 'result="Pass"' "$HOME/results.xml" | wc -l)
+  failed=$(grep -o 'result="Fail"' "$HOME/results.xml" | wc -l)
+  echo "$passed passed, $failed failed"
+fi
+exit $status
