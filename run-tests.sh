@@ -8,10 +8,16 @@ packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages:
 runner=${packages%/}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
 
 export HOME=$(mktemp -d) MONO_IOMAP=all
-xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" \
+# Xvfb picks a free display and writes its number once it is ready.
+Xvfb -displayfd 3 -screen 0 1280x1024x24 -nolisten tcp 3>"$HOME/display" 2>/dev/null &
+xvfb=$!
+trap 'kill $xvfb' EXIT
+while [ ! -s "$HOME/display" ]; do sleep 0.1; done
+export DISPLAY=:$(cat "$HOME/display")
+mono "$runner" \
   "$root/001_communtyupdater/tests/bin/Debug/net48/communtyupdater.Tests.dll" \
   "$root/002_editsettings/tests/bin/Debug/net48/editsettings.Tests.dll" \
-  -parallel none -xml "$HOME/results.xml"
+  -parallel none -noshadow -xml "$HOME/results.xml"
 status=$?
 if [ -f "$HOME/results.xml" ]; then
   passed=$(grep -o 'result="Pass"' "$HOME/results.xml" | wc -l)
