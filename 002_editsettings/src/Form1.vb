@@ -18,7 +18,7 @@ Public Class Form1
         ' "true" afterwards keeps later loads from applying them again.
         If readParameter("Basics", "general", "false") = "" Then
             Call edit_settings.default_settings.general()
-            Call registry.AddParameter("Basics", "General", "true")
+            Call registry.AddParameter("Basics", "general", "true")
         End If
         If readParameter("Basics", "sqf", "false") = "" Then
             Call edit_settings.default_settings.sqf()
