@@ -19,6 +19,8 @@ Public Class dialog_upd
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Application.Restart()
+        ' Under Mono, Exit inside ShowDialog ends only the dialog's loop: end this process here.
+        End
     End Sub
 
     Private Sub Timer_start_Tick(sender As Object, e As System.EventArgs) Handles Timer_start.Tick
