@@ -11,7 +11,8 @@ export HOME=$(mktemp -d) MONO_IOMAP=all
 # Xvfb picks a free display and writes its number once it is ready.
 Xvfb -displayfd 3 -screen 0 1280x1024x24 -nolisten tcp 3>"$HOME/display" 2>/dev/null &
 xvfb=$!
-trap 'kill $xvfb' EXIT
+# Waiting for Xvfb to end keeps it from removing the socket of a next run's Xvfb on the same display.
+trap 'kill $xvfb; wait $xvfb' EXIT
 while [ ! -s "$HOME/display" ]; do sleep 0.1; done
 export DISPLAY=:$(cat "$HOME/display")
 mono "$runner" \
