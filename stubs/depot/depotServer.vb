@@ -84,6 +84,7 @@ Public Class depotServer
         Using hash As SHA1 = SHA1.Create()
             digest = BitConverter.ToString(hash.ComputeHash(data)).Replace("-", "").ToLower()
         End Using
+        Dim day As String = File.GetLastWriteTimeUtc(installer).ToString("yyyy-MM-dd")
         Dim text As New MemoryStream
         Using writer As XmlWriter = XmlWriter.Create(text, New XmlWriterSettings With {.Indent = True, .Encoding = New UTF8Encoding(False)})
             writer.WriteStartElement("depot")
@@ -94,7 +95,7 @@ Public Class depotServer
                 writer.WriteAttributeString("version", tool(1))
                 writer.WriteAttributeString("installer", tool(0) & "_setup.exe")
                 writer.WriteAttributeString("type", tool(2))
-                writer.WriteAttributeString("date", File.GetLastWriteTimeUtc(installer).ToString("yyyy-MM-dd"))
+                writer.WriteAttributeString("date", day)
                 writer.WriteAttributeString("url", listener.Prefixes.First() & tool(0) & "_setup.exe")
                 writer.WriteAttributeString("size", data.Length.ToString())
                 writer.WriteAttributeString("sha1", digest)
