@@ -55,34 +55,37 @@ Public Class Dialog_update
     End Sub
 
     Public Shared Sub readXML()
+        ' A failed manifest download leaves no depot file: no tool matches then.
+        If Not My.Computer.FileSystem.FileExists(local_depotFile) Then fileInfo = {} : Exit Sub
 
-        Dim reader As System.Xml.XmlReader = New System.Xml.XmlTextReader(local_depotFile)
-        DirectCast(reader, System.Xml.XmlTextReader).XmlResolver = Nothing
+        Using reader As System.Xml.XmlReader = New System.Xml.XmlTextReader(local_depotFile)
+            DirectCast(reader, System.Xml.XmlTextReader).XmlResolver = Nothing
 
-        Do While (reader.Read())
-            Select Case reader.NodeType
+            Do While (reader.Read())
+                Select Case reader.NodeType
 
-                Case System.Xml.XmlNodeType.Element
+                    Case System.Xml.XmlNodeType.Element
 
-                    If reader.HasAttributes Then
-                        ' Only the first attribute identifies a tool, compared case-insensitively;
-                        ' the first match wins.
-                        If reader.GetAttribute(0).ToLower = ToolName.ToLower Then
-                            ' Reads by position, not name: version, installer, type, size, sha1
-                            ' sit at attributes 1, 2, 3, 6, 7, and Load ignores attribute 5. A
-                            ' matching element needs at least eight attributes, or GetAttribute
-                            ' throws.
-                            fileInfo = {reader.GetAttribute(1), reader.GetAttribute(2), reader.GetAttribute(3), reader.GetAttribute(6), reader.GetAttribute(7), reader.GetAttribute(5)}
-                            Exit Sub
+                        If reader.HasAttributes Then
+                            ' Only the first attribute identifies a tool, compared case-insensitively;
+                            ' the first match wins.
+                            If reader.GetAttribute(0).ToLower = ToolName.ToLower Then
+                                ' Reads by position, not name: version, installer, type, size, sha1
+                                ' sit at attributes 1, 2, 3, 6, 7, and Load ignores attribute 5. A
+                                ' matching element needs at least eight attributes, or GetAttribute
+                                ' throws.
+                                fileInfo = {reader.GetAttribute(1), reader.GetAttribute(2), reader.GetAttribute(3), reader.GetAttribute(6), reader.GetAttribute(7), reader.GetAttribute(5)}
+                                Exit Sub
+
+                            End If
 
                         End If
 
-                    End If
-
-            End Select
+                End Select
 
 
-        Loop
+            Loop
+        End Using
         ' An empty array tells Load no tool matched.
         fileInfo = {}
     End Sub

@@ -22,8 +22,12 @@ Public NotInheritable Class Splash
         ProgressBar1.PerformStep()
 
         ' Ping runs on the UI thread, so the splash stays frozen until the server answers or times
-        ' out.
-        Dim ping As Boolean = My.Computer.Network.Ping(registry_x86.registry.readParameter(settings.serverKeyPath, "server", ""))
+        ' out. An empty or unresolvable server name throws, and counts as no answer.
+        Dim ping As Boolean = False
+        Try
+            ping = My.Computer.Network.Ping(registry_x86.registry.readParameter(settings.serverKeyPath, "server", ""))
+        Catch ex As Exception
+        End Try
 
         If ping Then
             tools.DepotToolStripMenuItem.Image = My.Resources.taskSucceeded_ca

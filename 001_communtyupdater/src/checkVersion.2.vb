@@ -8,7 +8,11 @@ Public Class checkVersion
             My.Computer.FileSystem.DeleteFile(local_depotFile, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin)
         End If
 
-        My.Computer.Network.DownloadFile(dist_depotFile, local_depotFile, "", "", False, 3000, True)
+        ' A server that can't be reached leaves no depot file; the lookups below answer for that.
+        Try
+            My.Computer.Network.DownloadFile(dist_depotFile, local_depotFile, "", "", False, 3000, True)
+        Catch ex As Net.WebException
+        End Try
 
         With Form1
             fileTable("depbo", .l_local_depbo, .l_depot_depbo, .cb_depbo)
@@ -103,19 +107,21 @@ Public Class checkVersion
         Return "File not found"
     End Function
     Public Shared Function getDateFromDepot(ByVal settingName As String)
-        Dim reader As System.Xml.XmlTextReader = New System.Xml.XmlTextReader(local_depotFile)
-        reader.XmlResolver = Nothing
+        If Not My.Computer.FileSystem.FileExists(local_depotFile) Then Return "not available"
+        Using reader As System.Xml.XmlTextReader = New System.Xml.XmlTextReader(local_depotFile)
+            reader.XmlResolver = Nothing
 
-        While (reader.Read())
-            Select Case reader.NodeType
-                Case System.Xml.XmlNodeType.Element
-                    If (reader.HasAttributes) Then
-                        If reader.GetAttribute(0).ToLower = settingName.ToLower Then
-                            Return reader.GetAttribute(1).ToLower
+            While (reader.Read())
+                Select Case reader.NodeType
+                    Case System.Xml.XmlNodeType.Element
+                        If (reader.HasAttributes) Then
+                            If reader.GetAttribute(0).ToLower = settingName.ToLower Then
+                                Return reader.GetAttribute(1).ToLower
+                            End If
                         End If
-                    End If
-            End Select
-        End While
+                End Select
+            End While
+        End Using
 
         Return "not available"
     End Function

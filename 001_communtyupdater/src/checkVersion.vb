@@ -206,7 +206,8 @@ Public Class checkVersion
     ''' wins. A matching element with only one attribute makes GetAttribute(1) throw.
     ''' </summary>
     Public Shared Function getDateFromDepot(settingName As String)
-        ' depot.xml must exist here; local() downloads it before any lookup.
+        ' local() downloads depot.xml before any lookup; a failed download leaves none.
+        If Not My.Computer.FileSystem.FileExists(local_depotFile) Then Return "not available"
         Using reader As XmlReader = New XmlTextReader(local_depotFile)
             While reader.Read()
                 Select Case reader.NodeType
@@ -226,6 +227,7 @@ Public Class checkVersion
     ''' so a matching element needs at least eight attributes.
     ''' </summary>
     Public Shared Function  getAdditionalInfo(settingName As String)
+        If Not My.Computer.FileSystem.FileExists(local_depotFile) Then Return "not_found"
         Using reader As XmlReader = New XmlTextReader(local_depotFile)
             While reader.Read()
                 Select Case reader.NodeType

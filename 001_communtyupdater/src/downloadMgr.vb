@@ -29,14 +29,16 @@ Public Class downloadMgr
     Public Shared Function download(source As String, destination As String, Optional ui As Boolean = False) As Boolean
         Dim result As Boolean = False
         Try
-            ' Overwrites the destination and times out after 3000 ms. Only ArgumentException is
-            ' caught here; other failures reach the caller.
+            ' Overwrites the destination and times out after 3000 ms. A bad address and a failed
+            ' transfer (server unreachable, timeout) are logged here and leave no file.
             My.Computer.Network.DownloadFile(source, destination, "", "", ui, 3000, True, FileIO.UICancelOption.DoNothing)
         Catch ex As ArgumentException
             writeLog(ex.ParamName)
             If ex.InnerException IsNot Nothing Then
                 writeLog(ex.InnerException.Message)
             End If
+            writeLog(ex.Message)
+        Catch ex As Net.WebException
             writeLog(ex.Message)
         End Try
         If My.Computer.FileSystem.FileExists(destination) Then

@@ -45,26 +45,37 @@ Public Class local_depot
         writeLog("=====================================================================")
         writeLog("== Begin of trace ==")
         writeLog(className & "->depot->populate(-1)")
-        Dim readDepot As System.Xml.XmlTextReader = New System.Xml.XmlTextReader(checkVersion.local_depotFile)
-        readDepot.XmlResolver = Nothing
-        While (readDepot.Read())
-            Select Case readDepot.NodeType
-                Case System.Xml.XmlNodeType.Element
-                    If (readDepot.HasAttributes) Then
-                        If readDepot.GetAttribute(0).ToLower <> "public" Then
-                            fName = readDepot.GetAttribute(2)
-                            writeLog(className & "->depot->get(""" & fName & """)")
-                            If My.Computer.FileSystem.FileExists(depot & "\" & fName) = True Then
-                                writeLog("result: file already in the depot, skipped.")
-                            Else
-                                My.Computer.Network.DownloadFile(registry_x86.registry.readParameter(settings.serverKeyPath, "url", "") & fName, depot & "\" & fName)
-                                writeLog("result: """ & fName & """")
+        ' A failed manifest download leaves no depot file, and so nothing to fetch.
+        If Not My.Computer.FileSystem.FileExists(checkVersion.local_depotFile) Then
+            writeLog("Missing manifest, cannot continue")
+            Return
+        End If
+        Using readDepot As System.Xml.XmlTextReader = New System.Xml.XmlTextReader(checkVersion.local_depotFile)
+            readDepot.XmlResolver = Nothing
+            While (readDepot.Read())
+                Select Case readDepot.NodeType
+                    Case System.Xml.XmlNodeType.Element
+                        If (readDepot.HasAttributes) Then
+                            If readDepot.GetAttribute(0).ToLower <> "public" Then
+                                fName = readDepot.GetAttribute(2)
+                                writeLog(className & "->depot->get(""" & fName & """)")
+                                If My.Computer.FileSystem.FileExists(depot & "\" & fName) = True Then
+                                    writeLog("result: file already in the depot, skipped.")
+                                Else
+                                    ' An unreachable server leaves no file and goes on with the next one.
+                                    Try
+                                        My.Computer.Network.DownloadFile(registry_x86.registry.readParameter(settings.serverKeyPath, "url", "") & fName, depot & "\" & fName)
+                                    Catch ex As Net.WebException
+                                        writeLog(ex.Message)
+                                    End Try
+                                    writeLog("result: """ & fName & """")
+                                End If
                             End If
                         End If
-                    End If
-            End Select
+                End Select
 
-        End While
+            End While
+        End Using
         writeLog(className & "->depot->finalize()")
         Console.WriteLine("Depot populated")
         Console.WriteLine("== End of trace ==")

@@ -29,39 +29,47 @@ Public Class local_depot
         writeLog(className & "->depot->populate(-1)")
 
         If Not My.Computer.FileSystem.DirectoryExists(depot) Then My.Computer.FileSystem.CreateDirectory(depot)
-        Dim myReader As XmlReader = New XmlTextReader(checkVersion.local_depotFile) With {.XmlResolver = Nothing}
-        While myReader.Read()
-            Select Case myReader.NodeType
-                Case XmlNodeType.Element
-                    If myReader.HasAttributes Then
-                        If myReader.GetAttribute(0).ToLower <> "public" Then
-                            Dim fileName As String = myReader.GetAttribute(2)
-                            Dim fileTargetPath As String
-                            Dim fileUrl As String
+        ' A failed manifest download leaves no depot file, and so nothing to fetch.
+        If Not My.Computer.FileSystem.FileExists(checkVersion.local_depotFile) Then
+            writeLog("Missing manifest, cannot continue")
+            dialog_populate.l_status.Text = "Missing manifest, cannot continue"
+            dialog_populate.OK_Button.Enabled = True
+            Exit Sub
+        End If
+        Using myReader As XmlReader = New XmlTextReader(checkVersion.local_depotFile) With {.XmlResolver = Nothing}
+            While myReader.Read()
+                Select Case myReader.NodeType
+                    Case XmlNodeType.Element
+                        If myReader.HasAttributes Then
+                            If myReader.GetAttribute(0).ToLower <> "public" Then
+                                Dim fileName As String = myReader.GetAttribute(2)
+                                Dim fileTargetPath As String
+                                Dim fileUrl As String
 
-                            writeLog(className & "->depot->get(""" & fileName & """)")
-                            If My.Computer.FileSystem.FileExists(depot & "\" & fileName) Then
-                                writeLog("result: file already in the depot, skipped.")
-                            Else
-
-                                fileTargetPath = depot & "\" & fileName
-                                fileUrl = readParameter(settings.serverKeyPath, "url", "") & fileName
-
-                                downloadMgr.getFile(fileUrl, fileTargetPath, False)
-
+                                writeLog(className & "->depot->get(""" & fileName & """)")
                                 If My.Computer.FileSystem.FileExists(depot & "\" & fileName) Then
-                                    writeLog(className & "->depot->get(""" & fileName & """)->Succeeded")
+                                    writeLog("result: file already in the depot, skipped.")
                                 Else
-                                    writeLog(className & "->depot->get(""" & fileName & """)->Failed")
-                                End If
 
-                                writeLog("result: """ & fileName & """")
+                                    fileTargetPath = depot & "\" & fileName
+                                    fileUrl = readParameter(settings.serverKeyPath, "url", "") & fileName
+
+                                    downloadMgr.getFile(fileUrl, fileTargetPath, False)
+
+                                    If My.Computer.FileSystem.FileExists(depot & "\" & fileName) Then
+                                        writeLog(className & "->depot->get(""" & fileName & """)->Succeeded")
+                                    Else
+                                        writeLog(className & "->depot->get(""" & fileName & """)->Failed")
+                                    End If
+
+                                    writeLog("result: """ & fileName & """")
+                                End If
                             End If
                         End If
-                    End If
-            End Select
+                End Select
 
-        End While
+            End While
+        End Using
 
         writeLog(className & "->depot->finalize()")
         dialog_populate.bPopulateDone.Variable = True

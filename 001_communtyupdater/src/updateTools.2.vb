@@ -44,7 +44,14 @@ Public Class updateTools
 
         writeLog(className & "->init" & _ok)
         writeLog("system->network->ping(" & readParameter(settings.serverKeyPath, "server", "") & ")")
-        If My.Computer.Network.Ping(readParameter(settings.serverKeyPath, "server", "")) Then
+        ' An empty or unresolvable server name throws instead of answering False.
+        Dim bIsServerOnline As Boolean = False
+        Try
+            bIsServerOnline = My.Computer.Network.Ping(readParameter(settings.serverKeyPath, "server", ""))
+        Catch ex As Exception
+            writeLog(ex.Message)
+        End Try
+        If bIsServerOnline Then
             writeLog(className & "->bIsServerOnline:=true")
 
         Else
@@ -148,7 +155,12 @@ Public Class updateTools
 
                 writeLog(className & "->" & p1 & "->getFile()")
                 If Not My.Computer.FileSystem.FileExists(depot & "\" & sFile) Then
-                    My.Computer.Network.DownloadFile(sLink, depot & "\" & sFile)
+                    ' An unreachable server leaves no file, and the check below reports it.
+                    Try
+                        My.Computer.Network.DownloadFile(sLink, depot & "\" & sFile)
+                    Catch ex As Net.WebException
+                        writeLog(ex.Message)
+                    End Try
                     If My.Computer.FileSystem.FileExists(depot & "\" & sFile) Then
                         writeLog("Result: " & depot & "\" & sFile)
                     Else

@@ -38,7 +38,13 @@ Public Class updateTools
         writeLog("system->network->ping(" & readParameter(settings.serverKeyPath, "server", "") & ")")
 
 
-        Dim bIsServerOnline As Boolean = My.Computer.Network.Ping(readParameter(settings.serverKeyPath, "server", ""), 2000)
+        ' An empty or unresolvable server name throws instead of answering False.
+        Dim bIsServerOnline As Boolean = False
+        Try
+            bIsServerOnline = My.Computer.Network.Ping(readParameter(settings.serverKeyPath, "server", ""), 2000)
+        Catch ex As Exception
+            writeLog(ex.Message)
+        End Try
         If bIsServerOnline = True Then
             writeLog(className & "->bIsServerOnline:=true")
         Else

@@ -42,6 +42,43 @@ Public Class StartTests
         Assert.Equal(If(installed, "true", "false"), registry.readParameter(settings.AppKeyPath, tool & "IsInstalled", ""))
     End Sub
 
+    ''' <summary>
+    ''' Nothing listens at the manifest's address and the server's name does not resolve.
+    ''' </summary>
+    <Fact>
+    Public Sub UnreachableDepotStartsInTheFailureState()
+        Dim served As String = checkVersion.dist_depotFile
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        checkVersion.dist_depotFile = "http://127.0.0.1:" & CType(probe.LocalEndpoint, Net.IPEndPoint).Port & "/tools/xml"
+        probe.Stop()
+        Global.communty_updater.My.MySettings.Default("server") = "nohost.invalid"
+        Try
+            Dim splash As New Splash
+            splash.Show()
+            Dim tools As tools = Global.communty_updater.My.Forms.tools
+            Assert.True(tools.Visible)
+            Assert.Equal("Failure", tools.DepotToolStripMenuItem.Text)
+            Assert.Equal("not available", tools.l_depot_deKey.Text)
+            Assert.False(tools.cb_dekey.Enabled)
+
+            Dialog_update.ToolName = "dekey"
+            Dim details As New Dialog_update
+            details.Show()
+            Assert.Equal("Application is not ready", details.l_stared.Text)
+            details.Close()
+
+            local_depot.populate()
+            Assert.Equal("Missing manifest, cannot continue", Global.communty_updater.My.Forms.dialog_populate.l_status.Text)
+            tools.Close()
+        Finally
+            checkVersion.dist_depotFile = served
+            Global.communty_updater.My.MySettings.Default("server") = "127.0.0.1"
+            settings.init()
+            UpdaterFixture.ForgetDialogs()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub CheckingAnUpToDateToolForcesItsReinstall()
         Dim tools As tools = UpdaterFixture.StartedTools()
