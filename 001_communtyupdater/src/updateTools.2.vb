@@ -119,20 +119,23 @@ Public Class updateTools
             writeLog(className & "->" & p1 & "->getVersion()" & _ok)
             sFile = ""
             sLink = ""
-            Dim obj_reader As XmlReader = New XmlTextReader(checkVersion.local_depotFile)
-            While (obj_reader.Read())
-                Select Case obj_reader.NodeType
-                    Case XmlNodeType.Element
-                        Dim b_reader = obj_reader.HasAttributes
-                        If b_reader Then
-                            If obj_reader.GetAttribute(0).ToLower = p1.ToLower Then
-                                sFile = obj_reader.GetAttribute(2)
-                                AddParameter(settings.AppKeyPath, p1 & "DepotVersion", obj_reader.GetAttribute(1))
-                                AddParameter(settings.AppKeyPath, p1 & "Installer", obj_reader.GetAttribute(2))
+            Dim sSha1 As String = ""
+            Using obj_reader As XmlReader = New XmlTextReader(checkVersion.local_depotFile)
+                While (obj_reader.Read())
+                    Select Case obj_reader.NodeType
+                        Case XmlNodeType.Element
+                            Dim b_reader = obj_reader.HasAttributes
+                            If b_reader Then
+                                If obj_reader.GetAttribute(0).ToLower = p1.ToLower Then
+                                    sFile = obj_reader.GetAttribute(2)
+                                    sSha1 = obj_reader.GetAttribute(7)
+                                    AddParameter(settings.AppKeyPath, p1 & "DepotVersion", obj_reader.GetAttribute(1))
+                                    AddParameter(settings.AppKeyPath, p1 & "Installer", obj_reader.GetAttribute(2))
+                                End If
                             End If
-                        End If
-                End Select
-            End While
+                    End Select
+                End While
+            End Using
 
 
             writeLog(className & "->" & p1 & "->install->bState=1")
@@ -173,6 +176,19 @@ Public Class updateTools
                     writeLog(className & "->" & p1 & "->getFile->cancel /reason:file exists")
                     writeLog("Result: " & depot & "\" & sFile)
 
+                End If
+
+                ' The installer runs only when its sha1 is the one the manifest gives; a file
+                ' that differs is removed, so that the next run downloads it again.
+                Dim sDigest As String
+                Using hash As Security.Cryptography.SHA1 = Security.Cryptography.SHA1.Create(), stream As FileStream = File.OpenRead(depot & "\" & sFile)
+                    sDigest = BitConverter.ToString(hash.ComputeHash(stream)).Replace("-", "")
+                End Using
+                If Not sDigest.Equals(sSha1, StringComparison.OrdinalIgnoreCase) Then
+                    writeLog(className & "->" & p1 & "->install->cancel /reason:sha1 " & sDigest & " is not " & sSha1)
+                    My.Computer.FileSystem.DeleteFile(depot & "\" & sFile)
+                    Console.WriteLine("")
+                    Return
                 End If
 
                 writeLog(className & "->" & p1 & "->install->prepare(System.Diagnostics.Process)")

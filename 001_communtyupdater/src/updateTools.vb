@@ -139,22 +139,25 @@ Public Class updateTools
             writeLog(className & "->" & toolName & "->getVersion()" & _ok)
             Dim shortLink As String = ""
             Dim fileLink As String = ""
-            Dim myReader As XmlReader = New XmlTextReader(checkVersion.local_depotFile) With {.XmlResolver = Nothing}
-            While myReader.Read()
-                Select Case myReader.NodeType
-                    Case XmlNodeType.Element
-                        If myReader.HasAttributes Then
-                            If myReader.GetAttribute(0).ToLower = toolName.ToLower Then
-                                shortLink = myReader.GetAttribute(2)
-                                AddParameter(settings.AppKeyPath, toolName & "DepotVersion", myReader.GetAttribute(1))
-                                AddParameter(settings.AppKeyPath, toolName & "Installer", myReader.GetAttribute(2))
+            Dim sha1 As String = ""
+            Using myReader As XmlReader = New XmlTextReader(checkVersion.local_depotFile) With {.XmlResolver = Nothing}
+                While myReader.Read()
+                    Select Case myReader.NodeType
+                        Case XmlNodeType.Element
+                            If myReader.HasAttributes Then
+                                If myReader.GetAttribute(0).ToLower = toolName.ToLower Then
+                                    shortLink = myReader.GetAttribute(2)
+                                    sha1 = myReader.GetAttribute(7)
+                                    AddParameter(settings.AppKeyPath, toolName & "DepotVersion", myReader.GetAttribute(1))
+                                    AddParameter(settings.AppKeyPath, toolName & "Installer", myReader.GetAttribute(2))
+                                End If
+
+
                             End If
+                    End Select
 
-
-                        End If
-                End Select
-
-            End While
+                End While
+            End Using
 
 
 
@@ -193,6 +196,20 @@ Public Class updateTools
             Else
                 writeLog(className & "->" & toolName & "->getFile->cancel /reason:file exists")
                 writeLog("Result: " & depot & "\" & shortLink)
+            End If
+
+            ' The installer runs only when its sha1 is the one the manifest gives; a file that
+            ' differs is removed, so that the next run downloads it again.
+            Dim digest As String
+            Using hash As Security.Cryptography.SHA1 = Security.Cryptography.SHA1.Create(), stream As FileStream = File.OpenRead(depot & "\" & shortLink)
+                digest = BitConverter.ToString(hash.ComputeHash(stream)).Replace("-", "")
+            End Using
+            If Not digest.Equals(sha1, StringComparison.OrdinalIgnoreCase) Then
+                writeLog(className & "->" & toolName & "->install->cancel /reason:sha1 " & digest & " is not " & sha1)
+                My.Computer.FileSystem.DeleteFile(depot & "\" & shortLink)
+                MsgBox("Install failed.", vbCritical, toolName)
+                _errorList.Add(toolName & ": Checksum mismatch")
+                Exit Sub
             End If
 
             writeLog(className & "->" & toolName & "->install->prepare(System.Diagnostics.Process)")

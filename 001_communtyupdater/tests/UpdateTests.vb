@@ -36,6 +36,27 @@ Public Class UpdateTests
     End Sub
 
     <Fact>
+    Public Sub InstallerThatDiffersFromTheManifestIsNotRun()
+        Dim tools As tools = UpdaterFixture.StartedTools()
+        Dim folder As String = Directory.CreateDirectory(Path.Combine(UpdaterFixture.Scratch, "tampered")).FullName
+        registry.AddParameter(settings.AppKeyPath, "DePacPath", folder)
+        Dim tampered As String = Path.Combine(Directory.CreateDirectory(UpdaterFixture.Depot).FullName, "DePac_setup.exe")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "installer.exe"), tampered, True)
+        File.AppendAllText(tampered, "tampered")
+        tools.UncheckAllToolStripMenuItem.PerformClick()
+        tools.cb_depac.Checked = True
+        Try
+            Assert.Contains("DePac: Install failed.", InstallUpdate(tools))
+            Assert.False(File.Exists(Path.Combine(folder, "DePac.exe")))
+            Assert.False(File.Exists(tampered))
+        Finally
+            ' The program restarts after an update; here the next update must start with no errors.
+            CType(GetType(updateTools).GetField("_errorList", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), List(Of String)).Clear()
+            tools.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub InstallerNameLeavingTheDepotIsRefused()
         Dim tools As tools = UpdaterFixture.StartedTools()
         File.WriteAllText(checkVersion.local_depotFile,
