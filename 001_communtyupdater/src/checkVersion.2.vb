@@ -72,11 +72,13 @@ Public Class checkVersion
         locMeta = Split(local.Text, "-")
         depoMeta = Split(depot.Text, "-")
         If locMeta.Length = 5 AndAlso depoMeta.Length = 5 Then
-            For increment = 0 To 3
+            For increment = 0 To 4
+                If CInt(locMeta(increment)) > CInt(depoMeta(increment)) Then Exit For
                 If CInt(locMeta(increment)) < CInt(depoMeta(increment)) Then
                     action.Text = "Update"
                     action.ForeColor = Color.DarkOrange
                     action.Checked = True
+                    Exit For
                 End If
             Next
             If action.Text <> "Update" Then

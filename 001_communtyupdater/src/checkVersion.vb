@@ -132,17 +132,19 @@ Public Class checkVersion
         ' Проверяем, чтобы разбитые строки обоих файлов состояли из пяти элементов, например "0-5-0-30-117"
         If loc.Length = 5 AndAlso dep.Length = 5 Then
             Dim a As Integer
-            ' Only the first four fields are compared; the fifth never affects the result. Any
-            ' field lower locally marks Update, and nothing later resets it, so local
-            ' "0-5-0-30-117" against depot "0-5-1-2-0" becomes Update at the third field. CInt
-            ' throws on a field that is not a number.
-            For a = 0 To 3
+            ' The five fields are compared in order and the first that differs decides: lower
+            ' locally marks Update, so local "0-5-0-30-117" against depot "0-5-1-2-0" becomes
+            ' Update at the third field, and local "1-0-0-0-0" is up to date. CInt throws on a
+            ' field that is not a number.
+            For a = 0 To 4
+                If CInt(loc(a)) > CInt(dep(a)) Then Exit For
                 If CInt(loc(a)) < CInt(dep(a)) Then
                     action.Text = "Update"
 
                     AddParameter(settings.AppKeyPath, tool & "UpdateNeeded", "1")
                     action.ForeColor = Color.DarkOrange
                     action.Checked = True
+                    Exit For
                 End If
             Next a
             ' Without five parts on both sides this block is skipped and the text stays as set

@@ -24,6 +24,7 @@ Public Class StartTests
     <InlineData("DeKey", "", False, "Install")>
     <InlineData("DeKey", "0-5-0-30-117", True, "Update")>
     <InlineData("DePac", "0-5-1-2-0", True, "up to date")>
+    <InlineData("DePac", "1-0-0-0-0", True, "up to date")>
     <InlineData("SetVersion", "0-5-1-2-0", True, "Unmanaged")>
     Public Sub FileTableClassifiesEachTool(tool As String, recorded As String, installed As Boolean, expected As String)
         UpdaterFixture.StartedTools().Close()
