@@ -73,7 +73,8 @@ Partial Public Class tools
         For row As Integer = rowIndex + 1 To panel.RowCount - 1
             For column As Integer = 0 To panel.ColumnCount - 1
                 Dim control As Control = panel.GetControlFromPosition(column, row)
-                panel.SetRow(control, row - 1)
+                ' An empty cell gives Nothing, and there is nothing to move.
+                If control IsNot Nothing Then panel.SetRow(control, row - 1)
             Next
         Next
 

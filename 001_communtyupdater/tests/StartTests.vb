@@ -81,6 +81,23 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub RemoveRowMovesUpTheRowsBelowPastEmptyCells()
+        Using window As New tools
+            Dim panel As New TableLayoutPanel With {.ColumnCount = 2, .RowCount = 3}
+            For row As Integer = 0 To 2
+                panel.RowStyles.Add(New RowStyle)
+            Next
+            Dim removed As New Label, below As New Label
+            panel.Controls.Add(removed, 0, 0)
+            panel.Controls.Add(below, 0, 2)
+            window.RemoveRow(panel, 0)
+            Assert.False(panel.Controls.Contains(removed))
+            Assert.Equal(1, panel.GetRow(below))
+            Assert.Equal(2, panel.RowCount)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CheckingAnUpToDateToolForcesItsReinstall()
         Dim tools As tools = UpdaterFixture.StartedTools()
         tools.cb_dekey.Text = "up to date"
