@@ -24,9 +24,8 @@ Public Class Form1
             If (My.Computer.FileSystem.DirectoryExists(registry.readParameter(settings.CConfigPath, "depot", ""))) Then
                 Dim aFiles As String()
                 ' Get array of all file names. 
-                aFiles = System.IO.Directory.GetFiles(registry.readParameter(settings.CConfigPath, "depot", ""))
-                ' GetFiles is not recursive, so a depot holding only subfolders and no top-level
-                ' files is left as is.
+                ' Subfolders count too, so a depot holding files only in subfolders is deleted.
+                aFiles = System.IO.Directory.GetFiles(registry.readParameter(settings.CConfigPath, "depot", ""), "*", System.IO.SearchOption.AllDirectories)
                 If (aFiles.Length > 0) Then
                     ' DeleteDirectory removes the depot folder itself, so CreateDirectory restores
                     ' it empty at the same path.

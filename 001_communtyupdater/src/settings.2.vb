@@ -13,9 +13,13 @@ Public Class settings
     Public Shared Sub install()
         Dim rk As Microsoft.Win32.RegistryKey
         rk = My.Computer.Registry.CurrentUser.CreateSubKey("Software\bohemia interactive\Poseidon Tools")
+        rk.Close()
         rk = My.Computer.Registry.CurrentUser.CreateSubKey("Software\bohemia interactive\Poseidon Tools" & updaterKeyPath)
+        rk.Close()
         rk = My.Computer.Registry.CurrentUser.CreateSubKey("Software\bohemia interactive\Poseidon Tools" & AppKeyPath)
+        rk.Close()
         rk = My.Computer.Registry.CurrentUser.CreateSubKey("Software\bohemia interactive\Poseidon Tools" & serverKeyPath)
+        rk.Close()
         rk = My.Computer.Registry.CurrentUser.CreateSubKey("Software\bohemia interactive\Poseidon Tools" & CConfigPath)
         rk.Close()
 

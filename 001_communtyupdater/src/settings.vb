@@ -15,11 +15,15 @@ Public Class settings
         Dim myKey As Microsoft.Win32.RegistryKey
 
         myKey = My.Computer.Registry.CurrentUser.CreateSubKey("Software\bohemia interactive\Poseidon Tools")
+        myKey.Close()
 
         myKey = My.Computer.Registry.CurrentUser.CreateSubKey("Software\bohemia interactive\Poseidon Tools" & updaterKeyPath)
+        myKey.Close()
 
         myKey = My.Computer.Registry.CurrentUser.CreateSubKey("Software\bohemia interactive\Poseidon Tools" & AppKeyPath)
+        myKey.Close()
         myKey = My.Computer.Registry.CurrentUser.CreateSubKey("Software\bohemia interactive\Poseidon Tools" & serverKeyPath)
+        myKey.Close()
         myKey = My.Computer.Registry.CurrentUser.CreateSubKey("Software\bohemia interactive\Poseidon Tools" & CConfigPath)
         myKey.Close()
 

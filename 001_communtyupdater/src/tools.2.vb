@@ -107,9 +107,9 @@ Partial Public Class tools
         If MsgBox("Do you want to delete your local depot?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             If My.Computer.FileSystem.DirectoryExists(readParameter(CConfigPath, "depot", "")) Then
                 Dim files As String()
-                ' Directory.GetFiles counts only top-level files, so a depot that holds only
-                ' subfolders is left as it is.
-                files = Directory.GetFiles(readParameter(CConfigPath, "depot", ""))
+                ' Files in subfolders count too, so a depot that holds files only in subfolders
+                ' is deleted.
+                files = Directory.GetFiles(readParameter(CConfigPath, "depot", ""), "*", SearchOption.AllDirectories)
                 If files.Length > 0 Then
                     ' After deleting everything, the folder is created again so the configured
                     ' depot path still exists, now empty.

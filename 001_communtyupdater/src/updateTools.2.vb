@@ -204,6 +204,7 @@ Public Class updateTools
                 writeLog("waitUntil System.Diagnostics.Process.WaitForExit")
                 writeLog("installation of " & p1 & "....")
                 proc.WaitForExit()
+                proc.Dispose()
                 writeLog("installation of " & p1 & "[OK]")
                 Dim regkey As String = p1 & "Path"
                 Dim regfile As String = p1 & "File"
@@ -211,7 +212,7 @@ Public Class updateTools
                 localDir = readParameter(settings.AppKeyPath, regkey, "")
                 sFile = readParameter(settings.AppKeyPath, regfile, "")
                 oFile = My.Computer.FileSystem.GetFileInfo(localDir & "\" & sFile)
-                If oFile.Extension = ".dll" Or oFile.Extension = ".exe" Then
+                If oFile.Extension.ToLower = ".dll" Or oFile.Extension.ToLower = ".exe" Then
                     Dim loadVersionInfo As FileVersionInfo = FileVersionInfo.GetVersionInfo(localDir & "\" & sFile)
                     AddParameter(settings.AppKeyPath, p1 & "Version", loadVersionInfo.FileMajorPart.ToString & "." & _
                                  loadVersionInfo.FileMinorPart.ToString & "." & _

@@ -227,6 +227,7 @@ Public Class updateTools
 
             writeLog("waitUntil System.Diagnostics.Process.WaitForExit")
             installer.WaitForExit()
+            installer.Dispose()
             writeLog("installation of " & toolName & "[OK]")
 
             Dim binaryPathBaliseName As String = toolName & "Path"
@@ -244,7 +245,7 @@ Public Class updateTools
                 MsgBox("Install failed.", vbCritical, toolName)
             Else
                 Dim _fileInfo As FileInfo = My.Computer.FileSystem.GetFileInfo(binaryPath & "\" & binaryFile)
-                If _fileInfo.Extension = ".dll" Or _fileInfo.Extension = ".exe" Then
+                If _fileInfo.Extension.ToLower = ".dll" Or _fileInfo.Extension.ToLower = ".exe" Then
                     Dim _fileVersion As FileVersionInfo = FileVersionInfo.GetVersionInfo(binaryPath & "\" & binaryFile)
                     AddParameter(settings.AppKeyPath, toolName & "Version", _fileVersion.FileMajorPart.ToString & "." & _fileVersion.FileMinorPart.ToString & "." & _fileVersion.FileBuildPart.ToString & "." & _fileVersion.FilePrivatePart.ToString)
                     AddParameter(settings.AppKeyPath, toolName & "LegalCopyright", _fileVersion.LegalCopyright)
