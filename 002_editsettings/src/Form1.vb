@@ -71,7 +71,7 @@ Public Class Form1
                             Case "TM_ORGANIZATION_NAME"
                                 Node.InnerText = Me.tb_organizationName.Text
                             Case "TM_YEAR"
-                                Node.InnerText = "2014"
+                                Node.InnerText = Now.Year.ToString()
                         End Select
                     Next
                 End If

@@ -65,7 +65,7 @@ Public Class EditorTests
         Assert.Equal("JNT", text("TM_TAG"))
         Assert.Equal("janet@example.org", text("TM_EMAIL"))
         Assert.Equal("Janet's mods", text("TM_ORGANIZATION_NAME"))
-        Assert.Equal("2014", text("TM_YEAR"))
+        Assert.Equal(Now.Year.ToString(), text("TM_YEAR"))
         Assert.Equal("kept", text("OTHER"))
         Assert.Equal("Default", saved.SelectSingleNode("//dict/string").InnerText)
         Assert.False(File.Exists(preferences & ".cache"))
