@@ -47,6 +47,15 @@ Public Class downloadMgr
         Return result
     End Function
 
+    ''' <summary>
+    ''' The file's sha1 in hexadecimal, as the manifest gives it.
+    ''' </summary>
+    Public Shared Function sha1Of(file As String) As String
+        Using hash As Security.Cryptography.SHA1 = Security.Cryptography.SHA1.Create(), stream As IO.FileStream = IO.File.OpenRead(file)
+            Return BitConverter.ToString(hash.ComputeHash(stream)).Replace("-", "")
+        End Using
+    End Function
+
     Public Shared Sub writeLog(p1 As String)
         loggerDL = LogManager.GetLogger("download")
         loggerDL.Info(p1)

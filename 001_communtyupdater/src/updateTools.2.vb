@@ -180,10 +180,7 @@ Public Class updateTools
 
                 ' The installer runs only when its sha1 is the one the manifest gives; a file
                 ' that differs is removed, so that the next run downloads it again.
-                Dim sDigest As String
-                Using hash As Security.Cryptography.SHA1 = Security.Cryptography.SHA1.Create(), stream As FileStream = File.OpenRead(depot & "\" & sFile)
-                    sDigest = BitConverter.ToString(hash.ComputeHash(stream)).Replace("-", "")
-                End Using
+                Dim sDigest As String = downloadMgr.sha1Of(depot & "\" & sFile)
                 If Not sDigest.Equals(sSha1, StringComparison.OrdinalIgnoreCase) Then
                     writeLog(className & "->" & p1 & "->install->cancel /reason:sha1 " & sDigest & " is not " & sSha1)
                     My.Computer.FileSystem.DeleteFile(depot & "\" & sFile)

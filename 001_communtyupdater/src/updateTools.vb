@@ -200,10 +200,7 @@ Public Class updateTools
 
             ' The installer runs only when its sha1 is the one the manifest gives; a file that
             ' differs is removed, so that the next run downloads it again.
-            Dim digest As String
-            Using hash As Security.Cryptography.SHA1 = Security.Cryptography.SHA1.Create(), stream As FileStream = File.OpenRead(depot & "\" & shortLink)
-                digest = BitConverter.ToString(hash.ComputeHash(stream)).Replace("-", "")
-            End Using
+            Dim digest As String = downloadMgr.sha1Of(depot & "\" & shortLink)
             If Not digest.Equals(sha1, StringComparison.OrdinalIgnoreCase) Then
                 writeLog(className & "->" & toolName & "->install->cancel /reason:sha1 " & digest & " is not " & sha1)
                 My.Computer.FileSystem.DeleteFile(depot & "\" & shortLink)
