@@ -49,10 +49,7 @@ Public Class StartTests
     <Fact>
     Public Sub UnreachableDepotStartsInTheFailureState()
         Dim served As String = checkVersion.dist_depotFile
-        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        probe.Start()
-        checkVersion.dist_depotFile = "http://127.0.0.1:" & CType(probe.LocalEndpoint, Net.IPEndPoint).Port & "/tools/xml"
-        probe.Stop()
+        checkVersion.dist_depotFile = "http://127.0.0.1:" & UpdaterFixture.FreePort() & "/tools/xml"
         Global.communty_updater.My.MySettings.Default("server") = "nohost.invalid"
         Try
             Dim splash As New Splash

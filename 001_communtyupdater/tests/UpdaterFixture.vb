@@ -16,10 +16,7 @@ Public Class UpdaterFixture
     Private ReadOnly depotServer As depot.depotServer
 
     Public Sub New()
-        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        probe.Start()
-        Dim url As String = "http://127.0.0.1:" & CType(probe.LocalEndpoint, Net.IPEndPoint).Port & "/tools/"
-        probe.Stop()
+        Dim url As String = "http://127.0.0.1:" & FreePort() & "/tools/"
         Dim toolList As String = Path.Combine(Scratch, "tools.txt")
         File.WriteAllLines(toolList, {"# test depot", "DeKey 0-5-1-2-0 exe", "DePac 0-5-1-2-0 exe", "deogg 0-5-1-2-0 dll"})
         depotServer = New depot.depotServer(url, toolList, Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "installer.exe"))
@@ -33,6 +30,16 @@ Public Class UpdaterFixture
         Global.communty_updater.My.MySettings.Default("server") = "127.0.0.1"
         settings.init()
     End Sub
+
+    ''' <summary>
+    ''' A port on 127.0.0.1 that nothing listens on.
+    ''' </summary>
+    Public Shared Function FreePort() As Integer
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        FreePort = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+    End Function
 
     Public Shared ReadOnly Property Depot As String
         Get
