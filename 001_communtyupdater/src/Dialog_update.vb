@@ -27,7 +27,7 @@ Public Class Dialog_update
     End Sub
 
 
-    Private Sub Dialog_file_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Dialog_update_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         l_name.Text = ToolName
 
         readXML()

@@ -4,11 +4,11 @@
 Public Class dialog_populate
     Public WithEvents bPopulateDone As New boolChangeEvent
 
-    Private Sub dialog_upd_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub dialog_populate_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         title.Text = "Preparing for update"
     End Sub
 
-    Private Sub dialog_upd_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub dialog_populate_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' Closing is blocked until bPopulateDone becomes True.
         OK_Button.Enabled = False
     End Sub

@@ -26,7 +26,7 @@ Partial Public Class tools
         _btn.BackgroundImage = btnBg
 
     End Sub
-    Private Sub ForumsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         AboutBox1.ShowDialog()
     End Sub
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
@@ -132,7 +132,7 @@ Partial Public Class tools
     End Sub
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.NoInlining Or System.Runtime.CompilerServices.MethodImplOptions.NoOptimization)> _
-    Private Sub PrintPreviewToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PrintPreviewToolStripMenuItem.Click
+    Private Sub ViewLogToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ViewLogToolStripMenuItem.Click
         ' This opens the Logs folder beside the executable, with the path quoted for explorer.
         Process.Start("explorer.exe", """" & My.Application.Info.DirectoryPath & "\Logs""")
     End Sub

@@ -26,7 +26,7 @@ Partial Public Class tools
         dialog_update.ShowDialog()
     End Sub
 
-    Private Sub ForumsToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles ForumsToolStripMenuItem.Click
+    Private Sub ForumsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ForumsToolStripMenuItem.Click
         Process.Start("http://forums.bistudio.com/showthread.php?181766-Community-Tools-Updater")
     End Sub
 

@@ -71,7 +71,7 @@ Public Class MenuTests
     Public Sub ViewLogOpensTheLogsTheLoggersWrite()
         Dim tools As tools = UpdaterFixture.StartedTools()
         Dim logs As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Logs")
-        Assert.Equal(Global.communty_updater.My.Application.Info.DirectoryPath & "\Logs", UpdaterFixture.Explored(AddressOf tools.PrintPreviewToolStripMenuItem.PerformClick))
+        Assert.Equal(Global.communty_updater.My.Application.Info.DirectoryPath & "\Logs", UpdaterFixture.Explored(AddressOf tools.ViewLogToolStripMenuItem.PerformClick))
         Assert.Equal(Path.GetFullPath(logs), Path.GetFullPath(Global.communty_updater.My.Application.Info.DirectoryPath & "\Logs"))
         tools.Close()
 
