@@ -52,10 +52,10 @@ Public Class checkVersion
         Dim increment As Integer
         meta = registry_x86.registry.readParameter(settings.AppKeyPath, tool & "DepotVersion", "")
         If meta <> "" Then
-            local.Dock = 5 : depot.Dock = 5 : action.Dock = 5
+            local.Dock = DockStyle.Fill : depot.Dock = DockStyle.Fill : action.Dock = DockStyle.Fill
             local.Text = meta
         Else
-            local.Dock = 5 : depot.Dock = 5 : action.Dock = 5
+            local.Dock = DockStyle.Fill : depot.Dock = DockStyle.Fill : action.Dock = DockStyle.Fill
             local.Text = checkVersion.getDate(tool)
         End If
         depot.Text = checkVersion.getDateFromDepot(tool)

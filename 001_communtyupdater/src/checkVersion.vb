@@ -1,8 +1,5 @@
 Imports registry_x86.registry
 Imports log4net
-Imports log4net.Appender
-Imports log4net.Layout
-Imports System.IO
 Imports System.Xml
 
 ''' <summary>
@@ -109,7 +106,7 @@ Public Class checkVersion
         techLabel.AutoSize = True
         ' Tools missing from depot.xml cannot be selected.
         If depot.Text = "not available" Then
-            action.Enabled() = False
+            action.Enabled = False
             action.Text = "Unmanaged"
         End If
         If local.Text = "File not found" Then

@@ -10,18 +10,16 @@ Public Class downloadMgr
     ''' </summary>
     Public Shared Function getFile(source As String, destination As String, Optional showUI As Boolean = False) As Boolean
         Dim returnValue As Boolean = False
-        Dim retry As Integer = 1
         writeLog("New download " & Date.Now.ToShortDateString & " " & Date.Now.ToShortTimeString)
         writeLog("Source: " & source)
         writeLog("destination: " & destination)
-        For attempt As Integer = retry To 3
-            writeLog("Attempt " & retry)
+        For attempt As Integer = 1 To 3
+            writeLog("Attempt " & attempt)
             If download(source, destination, showUI) Then
                 writeLog("Success ")
                 returnValue = True
                 Exit For
             End If
-            retry += 1
         Next
         Return returnValue
     End Function
@@ -29,9 +27,9 @@ Public Class downloadMgr
     Public Shared Function download(source As String, destination As String, Optional ui As Boolean = False) As Boolean
         Dim result As Boolean = False
         Try
-            ' Overwrites the destination and times out after 3000 ms. A bad address and a failed
+            ' Overwrites the destination and times out after netmaxTimeout ms. A bad address and a failed
             ' transfer (server unreachable, timeout) are logged here and leave no file.
-            My.Computer.Network.DownloadFile(source, destination, "", "", ui, 3000, True, FileIO.UICancelOption.DoNothing)
+            My.Computer.Network.DownloadFile(source, destination, "", "", ui, settings.netmaxTimeout, True, FileIO.UICancelOption.DoNothing)
         Catch ex As ArgumentException
             writeLog(ex.ParamName)
             If ex.InnerException IsNot Nothing Then

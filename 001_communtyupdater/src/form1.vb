@@ -1,7 +1,6 @@
 Imports registry_x86
 
 Public Class Form1
-    Private Declare Auto Function AllocConsole Lib "kernel32.dll" () As Boolean
 
     Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         ' The grid stays disabled until settings.init and checkVersion.local both return; if

@@ -17,13 +17,6 @@ Public Class local_depot
 
     Public Shared Sub populate()
         dialog_populate.l_status.Text = "Initializing..."
-        Dim fileFormat As String = ""
-        For Each assembly As System.Reflection.Assembly In My.Application.Info.LoadedAssemblies
-            fileFormat = fileFormat & vbTab & assembly.FullName & vbCrLf
-        Next
-
-        Dim fileExe As String = My.Application.Info.DirectoryPath & "\" & My.Application.Info.AssemblyName & ".exe"
-
 
         writeLog("== Begin of trace ==")
         writeLog(className & "->depot->populate(-1)")

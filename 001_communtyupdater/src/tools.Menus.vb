@@ -43,11 +43,9 @@ Partial Public Class tools
         ' The tool table stays disabled while settings load, so no update dialog can open before
         ' the configuration is read.
         TableLayoutPanel1.Enabled = False
-        Dim renderer As New render.ContextualMenuRenderer
-        toolStrip_table.Renderer = renderer
+        toolStrip_table.Renderer = New render.ContextualMenuRenderer
 
-        Dim renderer2 As New render.MainMenuRenderer
-        MenuStrip1.Renderer = renderer2
+        MenuStrip1.Renderer = New render.MainMenuRenderer
 
         settings.init()
         TableLayoutPanel1.Enabled = True
@@ -131,7 +129,6 @@ Partial Public Class tools
         MsgBox("Missing manifest, cannot continue", MsgBoxStyle.Critical)
     End Sub
 
-    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.NoInlining Or System.Runtime.CompilerServices.MethodImplOptions.NoOptimization)> _
     Private Sub ViewLogToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ViewLogToolStripMenuItem.Click
         ' This opens the Logs folder beside the executable, with the path quoted for explorer.
         Process.Start("explorer.exe", """" & My.Application.Info.DirectoryPath & "\Logs""")

@@ -1,9 +1,3 @@
-Imports System.Runtime.InteropServices.Marshal
-Imports System.Globalization
-Imports System.Threading
-Imports Microsoft.Win32
-Imports Win = Microsoft.Win32
-
 Partial Public Class tools
     Inherits System.Windows.Forms.Form
 
@@ -57,7 +51,6 @@ Partial Public Class tools
     Private Sub cb_CheckedChanged(ByVal sender As CheckBox, ByVal e As EventArgs) _
     Handles _
     cb_deogg.CheckedChanged, _
-    cb_depbo.CheckedChanged, _
     cb_depbo.CheckedChanged, _
     cb_eliteness.CheckedChanged, _
     cb_indenter.CheckedChanged, _
@@ -113,9 +106,9 @@ Partial Public Class tools
         ' Setting Checked raises CheckedChanged, so the shared handler relabels each box as "Force
         ' reinstall" while the loop runs. The label test comes before the assignment, so each box
         ' is judged on its label before the change.
-        For Each item In CType(getCbList(), Object())
-            If item.enabled Then
-                If item.text.Tolower = "up to date" Then
+        For Each item In getCbList()
+            If item.Enabled Then
+                If item.Text.ToLower = "up to date" Then
                     item.Checked = True
                 End If
             End If
@@ -125,38 +118,38 @@ Partial Public Class tools
     Private Sub CheckAllToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CheckAllToolStripMenuItem.Click
         ' Disabled boxes are skipped by every bulk action, so a tool that cannot be chosen keeps
         ' its state.
-        For Each item In CType(getCbList(), Object())
-            If item.enabled Then
+        For Each item In getCbList()
+            If item.Enabled Then
                 item.Checked = True
             End If
         Next
     End Sub
 
     Private Sub UncheckAllToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UncheckAllToolStripMenuItem.Click
-        For Each item In CType(getCbList(), Object())
-            If item.enabled Then
+        For Each item In getCbList()
+            If item.Enabled Then
                 item.Checked = False
             End If
         Next
     End Sub
 
     Private Sub InvertSelectionToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InvertSelectionToolStripMenuItem.Click
-        For Each item In CType(getCbList(), Object())
-            If item.enabled Then
+        For Each item In getCbList()
+            If item.Enabled Then
                 ' A box showing "Up to date" that gets checked here becomes "Force reinstall". A
                 ' "Force reinstall" box that gets unchecked goes back to "Up to date", so
                 ' inverting twice restores both the labels and the checks.
-                item.Checked = IIf(item.checked, False, True)
+                item.Checked = Not item.Checked
             End If
         Next
     End Sub
 
     Private Sub InstallOfUninstalledToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InstallOfUninstalledToolStripMenuItem.Click
-        For Each item In CType(getCbList(), Object())
-            If item.enabled Then
+        For Each item In getCbList()
+            If item.Enabled Then
                 ' Only tools labelled "install" are picked, matched in lower case. Up-to-date
                 ' tools and tools with any other label stay as they are.
-                If item.text.Tolower = "install" Then
+                If item.Text.ToLower = "install" Then
                     item.Checked = True
                 End If
             End If
@@ -165,11 +158,9 @@ Partial Public Class tools
 
     ''' <summary>
     ''' A new array is built on every call, and its order sets the order the bulk actions visit the
-    ''' boxes. A tool checkbox left out of this list is never reached by the context menu. The
-    ''' function has no declared type, so callers cast to Object() and reach Enabled, Text and
-    ''' Checked through late binding.
+    ''' boxes. A tool checkbox left out of this list is never reached by the context menu.
     ''' </summary>
-    Private Function getCbList()
+    Private Function getCbList() As CheckBox()
         Return New CheckBox() {cb_deogg,
                                cb_depbo,
                                cb_eliteness,
@@ -201,9 +192,9 @@ Partial Public Class tools
         ' This checks every enabled tool whose label is neither "up to date" nor "force
         ' reinstall", in any case. So tools needing an install or update are selected, and current
         ' ones are not reinstalled.
-        For Each item In CType(getCbList(), Object())
-            If item.enabled Then
-                If Not item.text.Tolower = "up to date" And Not item.text.Tolower = "force reinstall" Then
+        For Each item In getCbList()
+            If item.Enabled Then
+                If Not item.Text.ToLower = "up to date" And Not item.Text.ToLower = "force reinstall" Then
                     item.Checked = True
                 End If
             End If

@@ -1,5 +1,3 @@
-Imports Microsoft.Win32
-Imports System.Security.AccessControl
 Imports log4net
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class tools

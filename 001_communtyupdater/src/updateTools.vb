@@ -1,6 +1,4 @@
-Imports log4net
 Imports System.IO
-Imports Microsoft.Win32
 Imports System.Xml
 
 Imports registry_x86.registry
@@ -22,13 +20,6 @@ Public Class updateTools
         tools.TableLayoutPanel4.Enabled = False
         tools.Enabled = False
         tools.Button1.Text = "update in progress..."
-
-        Dim fileFormat As String = ""
-        For Each assembly As System.Reflection.Assembly In My.Application.Info.LoadedAssemblies
-            fileFormat = fileFormat & vbTab & assembly.FullName & vbCrLf
-        Next
-
-        Dim fileExe As String = My.Application.Info.DirectoryPath & "\" & My.Application.Info.AssemblyName & ".exe"
 
         writeLog("== Begin of trace ==")
         Form1.Visible = False

@@ -8,7 +8,6 @@ Public Class Form1
     Dim PoseidonPath As String = readParameter("", "path", "")
     Dim file As String = PoseidonPath & "\Data\Packages\Poseidon\options\Default.tmPreferences"
 
-    Private Declare Auto Function AllocConsole Lib "kernel32.dll" () As Boolean
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         tb_username.Text = readParameter("profile", "TM_FULLNAME", "")
         tb_contact.Text = readParameter("profile", "TM_EMAIL", "")
