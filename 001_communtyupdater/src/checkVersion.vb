@@ -179,16 +179,16 @@ Public Class checkVersion
     ''' </summary>
     Public Shared Function getDateFromLocal(settingName As String)
         writeLog(settingName & "")
-        Dim strPath As String = settingName & "Path"
-        Dim AutoFileL As String = settingName & "File"
-        Dim path As String = registry_x86.registry.readParameter(settings.AppKeyPath, strPath, "")
+        Dim pathSetting As String = settingName & "Path"
+        Dim fileSetting As String = settingName & "File"
+        Dim path As String = registry_x86.registry.readParameter(settings.AppKeyPath, pathSetting, "")
         writeLog("path=" & path & "")
         If My.Computer.FileSystem.DirectoryExists(path) Then
-            Dim am As String = registry_x86.registry.readParameter(settings.AppKeyPath, AutoFileL, "")
-            writeLog("strPath=" & strPath & "")
-            writeLog("strPath=" & AutoFileL & "")
-            If My.Computer.FileSystem.FileExists(path & "\" & am) Then
-                Dim tool As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(path & "\" & am)
+            Dim fileName As String = registry_x86.registry.readParameter(settings.AppKeyPath, fileSetting, "")
+            writeLog("strPath=" & pathSetting & "")
+            writeLog("strPath=" & fileSetting & "")
+            If My.Computer.FileSystem.FileExists(path & "\" & fileName) Then
+                Dim tool As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(path & "\" & fileName)
                 writeLog("Return " & tool.LastWriteTimeUtc.Year & "-" & tool.LastWriteTimeUtc.Month & "-" & tool.LastWriteTimeUtc.Day & "-" &
                          tool.LastWriteTimeUtc.Hour & "-" & tool.LastWriteTimeUtc.Minute & "")
                 Return tool.LastWriteTimeUtc.Year & "-" & tool.LastWriteTimeUtc.Month & "-" & tool.LastWriteTimeUtc.Day & "-" &

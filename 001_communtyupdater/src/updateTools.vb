@@ -218,12 +218,12 @@ Public Class updateTools
             installer.Dispose()
             writeLog("installation of " & toolName & "[OK]")
 
-            Dim binaryPathBaliseName As String = toolName & "Path"
-            Dim binaryFiletNameBalise As String = toolName & "File"
+            Dim binaryPathSetting As String = toolName & "Path"
+            Dim binaryFileSetting As String = toolName & "File"
 
-            binaryPath = readParameter(settings.AppKeyPath, binaryPathBaliseName, "")
+            binaryPath = readParameter(settings.AppKeyPath, binaryPathSetting, "")
 
-            binaryFile = readParameter(settings.AppKeyPath, binaryFiletNameBalise, "")
+            binaryFile = readParameter(settings.AppKeyPath, binaryFileSetting, "")
 
             If Not My.Computer.FileSystem.FileExists(binaryPath & "\" & binaryFile) Then
                 writeLog(className & "->" & toolName & "->install->bInstalled=0")
