@@ -1,5 +1,3 @@
-Imports communty_updater.checkVersion
-
 Public Class Dialog_update
 
     Private Shared local_depotFile As String = checkVersion.local_depotFile

@@ -1,5 +1,4 @@
 Imports System.Xml
-Imports System.IO
 
 Imports registry_x86.registry
 
