@@ -178,19 +178,19 @@ Public Class checkVersion
     ''' found" when the folder or file is missing.
     ''' </summary>
     Public Shared Function getDateFromLocal(settingName As String)
-        writeLog(settingName & "")
+        writeLog(settingName)
         Dim pathSetting As String = settingName & "Path"
         Dim fileSetting As String = settingName & "File"
         Dim path As String = registry_x86.registry.readParameter(settings.AppKeyPath, pathSetting, "")
-        writeLog("path=" & path & "")
+        writeLog("path=" & path)
         If My.Computer.FileSystem.DirectoryExists(path) Then
             Dim fileName As String = registry_x86.registry.readParameter(settings.AppKeyPath, fileSetting, "")
-            writeLog("strPath=" & pathSetting & "")
-            writeLog("strPath=" & fileSetting & "")
+            writeLog("strPath=" & pathSetting)
+            writeLog("strPath=" & fileSetting)
             If My.Computer.FileSystem.FileExists(path & "\" & fileName) Then
                 Dim tool As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(path & "\" & fileName)
                 writeLog("Return " & tool.LastWriteTimeUtc.Year & "-" & tool.LastWriteTimeUtc.Month & "-" & tool.LastWriteTimeUtc.Day & "-" &
-                         tool.LastWriteTimeUtc.Hour & "-" & tool.LastWriteTimeUtc.Minute & "")
+                         tool.LastWriteTimeUtc.Hour & "-" & tool.LastWriteTimeUtc.Minute)
                 Return tool.LastWriteTimeUtc.Year & "-" & tool.LastWriteTimeUtc.Month & "-" & tool.LastWriteTimeUtc.Day & "-" &
                          tool.LastWriteTimeUtc.Hour & "-" & tool.LastWriteTimeUtc.Minute
             End If
@@ -233,9 +233,7 @@ Public Class checkVersion
                     Case Xml.XmlNodeType.Element
                         If reader.HasAttributes Then
                             If reader.GetAttribute(0).ToLower = settingName.ToLower Then
-                                Dim ReturnString As String
-                                ReturnString = reader.GetAttribute(3).ToLower & ";" & reader.GetAttribute(7).ToLower
-                                Return ReturnString
+                                Return reader.GetAttribute(3).ToLower & ";" & reader.GetAttribute(7).ToLower
                             End If
                         End If
                 End Select
