@@ -5,19 +5,19 @@ Partial Public Class tools
     Private Sub l_tech_QueryAddons_Click(sender As Object, e As EventArgs) Handles l_tech_QueryAddons.Click
         ' The tool name goes in lower case, for example "QueryAddons" becomes "queryaddons". Any
         ' new tool link here should pass its name in the same form.
-        dialog_update.ToolName = "QueryAddons".ToLower
+        Dialog_update.ToolName = "QueryAddons".ToLower
         ' ShowDialog is modal and returns only after the update dialog closes.
-        dialog_update.ShowDialog()
+        Dialog_update.ShowDialog()
     End Sub
 
     Private Sub l_tech_SetVersion_Click(sender As Object, e As EventArgs) Handles l_tech_SetVersion.Click
-        dialog_update.ToolName = "SetVersion".ToLower
-        dialog_update.ShowDialog()
+        Dialog_update.ToolName = "SetVersion".ToLower
+        Dialog_update.ShowDialog()
     End Sub
 
     Private Sub l_tech_DeWss_Click(sender As Object, e As EventArgs) Handles l_tech_DeWss.Click
-        dialog_update.ToolName = "DeWss".ToLower
-        dialog_update.ShowDialog()
+        Dialog_update.ToolName = "DeWss".ToLower
+        Dialog_update.ShowDialog()
     End Sub
 
     Private Sub ForumsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ForumsToolStripMenuItem.Click
