@@ -27,8 +27,8 @@ Public Class downloadMgr
     Public Shared Function download(source As String, destination As String, Optional ui As Boolean = False) As Boolean
         Dim result As Boolean = False
         Try
-            ' Overwrites the destination and times out after netmaxTimeout ms. A bad address and a failed
-            ' transfer (server unreachable, timeout) are logged here and leave no file.
+            ' Overwrites the destination and times out after netmaxTimeout ms. A bad address and a
+            ' failed transfer (server unreachable, timeout) are logged here and leave no file.
             My.Computer.Network.DownloadFile(source, destination, "", "", ui, settings.netmaxTimeout, True, FileIO.UICancelOption.DoNothing)
         Catch ex As ArgumentException
             writeLog(ex.ParamName)
